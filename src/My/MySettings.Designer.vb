@@ -36,4 +36,14 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.MellaVio.My.MySettings
+            Get
+                Return Global.MellaVio.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
