@@ -72,6 +72,9 @@ Public Class frmWiiDrums
         xMinThresh = tbMinX.Value / 10
         zMaxThresh = tbMaxZ.Value / 10
         yMinThresh = tbMinY.Value / 10
+        lblMinXThresh.Text = xMinThresh.ToString
+        lblMinYThresh.Text = yMinThresh.ToString
+        lblMaxZThresh.Text = zMaxThresh.ToString
 
         ' -1 stays until a sample is picked for that pad or a preset is loaded.
         closedHatFile = -1
@@ -93,9 +96,9 @@ Public Class frmWiiDrums
 
         For Each Filename As String In Filenames
             If Filename.IndexOf(".dorvelin") > 0 Then
-                ' Keeps the text after the last backslash minus the last four characters, so
-                ' "...\Rock.dorvelin" is listed as "Rock".
-                shortname = Filename.Substring(Filename.LastIndexOf("\") + 1, Filename.Length - (Filename.LastIndexOf("\") + 1) - 4)
+                ' Keeps the file name without folder and extension, so "...\Rock.dorvelin" is
+                ' listed as "Rock".
+                shortname = System.IO.Path.GetFileNameWithoutExtension(Filename)
 
                 cmbPreset.Items.Add(shortname)
             End If
