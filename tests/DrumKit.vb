@@ -38,17 +38,14 @@ Public Class DrumKit
         Form.cmbPreset.SelectedItem = name
     End Sub
 
-    ''' <summary>One second of silence for each pad, and the preset "Kit" that assigns them.</summary>
-    Public Shared Sub WriteKit()
+    ''' <summary>One second of silence for each pad.</summary>
+    Public Shared Sub WriteSamples()
         Directory.CreateDirectory(Samples)
-        Dim preset As String = "-0.5^-0.5^0.5^"
         For Each pad As String In Pads
             Using writer As New WaveFileWriter(Sample(pad), New WaveFormat(8000, 8, 1))
                 writer.Write(New Byte(7999) {}, 0, 8000)
             End Using
-            preset &= Sample(pad) & "^"
         Next
-        File.WriteAllText(Path.Combine(Folder, "Kit.dorvelin"), preset)
     End Sub
 
     Public Shared Function Sample(ByVal pad As String) As String

@@ -3,8 +3,11 @@ Imports System.Reflection
 Public Class FormTests
     Implements IDisposable
 
+    ''' <summary>The preset "Kit" assigns a sample to each pad.</summary>
     Public Sub New()
-        DrumKit.WriteKit()
+        DrumKit.WriteSamples()
+        IO.File.WriteAllText(IO.Path.Combine(DrumKit.Folder, "Kit.dorvelin"),
+                             "-0.5^-0.5^0.5^" & String.Join("^", DrumKit.Pads.Select(AddressOf DrumKit.Sample)) & "^")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

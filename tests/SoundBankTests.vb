@@ -9,7 +9,7 @@ Public Class SoundBankTests
     Private ReadOnly c As String = DrumKit.Sample("snare")
 
     Public Sub New()
-        DrumKit.WriteKit()
+        DrumKit.WriteSamples()
         Console.SetOut(output)
     End Sub
 

@@ -89,7 +89,8 @@ Public Class SecondaryBuffer
 
     Public ReadOnly Property Status() As BufferStatus
         Get
-            Dim unused As Integer = PlayPosition
+            ' Reading the cursor stops a buffer that has played to its end.
+            Dim cursor As Integer = PlayPosition
             Return New BufferStatus With {.Playing = running}
         End Get
     End Property
