@@ -52,7 +52,7 @@ Public Class soundBank
 
         Public ReadOnly Property playing() As Boolean
             Get
-                Return mySound.Status.Playing
+                Return isLoaded AndAlso mySound.Status.Playing
             End Get
         End Property
 
@@ -65,7 +65,7 @@ Public Class soundBank
         End Sub
 
         Public Sub reset()
-            mySound.SetCurrentPosition(0)
+            If isLoaded Then mySound.SetCurrentPosition(0)
         End Sub
 
         Public Sub stopPlayback()
@@ -90,7 +90,7 @@ Public Class soundBank
         Public Sub setVol(ByVal percent As Double)
             'min value for volume is -10000 (aka silent)
             'max value for volume is 0 (aka the original volume)
-            mySound.Volume = -1 * (3000.0 * percent)
+            mySound.Volume = -1 * (3000.0 * (1 - percent))
         End Sub
 
         ''' <summary>
@@ -181,7 +181,7 @@ Public Class soundBank
         isPlaying = True
     End Sub
     Public Sub startSound(ByVal index As Integer, Optional ByVal asLoop As Boolean = False)
-        If index >= 0 And index < sounds.Count Then
+        If index >= 0 And index < sounds.Count AndAlso sounds(index).isLoaded Then
             If asLoop Then
                 sounds(index).isLoop = True
             End If

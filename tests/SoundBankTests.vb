@@ -79,4 +79,23 @@ Public Class SoundBankTests
         bank.startSound(0)
         Assert.Contains("volume: -1500, pan: 5000", Lines())
     End Sub
+
+    <Fact>
+    Public Sub SoundThatFailedToLoadIsSkippedByStartAndStop()
+        Dim bad As String = IO.Path.Combine(DrumKit.Samples, "bad.wav")
+        IO.File.WriteAllText(bad, "not a wave")
+        bank.addSound(a)
+        Dim closeMessage As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler closeMessage.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(1, bank.addSound(bad))
+        closeMessage.Dispose()
+
+        bank.startSound(1)
+        bank.startSound(0)
+        bank.stopSound(1)
+        bank.stopSound(0)
+        Dim played As String = Lines()
+        Assert.Contains("play " & a, played)
+        Assert.Contains("stop " & a, played)
+    End Sub
 End Class
