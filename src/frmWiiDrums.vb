@@ -195,10 +195,10 @@ Public Class frmWiiDrums
 
     Public Sub SaveTextToFile(ByVal strData As String, ByVal FullPath As String)
         Try
-            Dim objReader As System.IO.StreamWriter
-            objReader = New System.IO.StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            Dim objWriter As System.IO.StreamWriter
+            objWriter = New System.IO.StreamWriter(FullPath)
+            objWriter.Write(strData)
+            objWriter.Close()
         Catch Ex As Exception
             MsgBox("Error writing to " & FullPath)
         End Try
